@@ -26,9 +26,8 @@ Public Class Form1
         Dim L As Single = CSng(Strs.Length)
         For Cp As Integer = 0 To CInt(L - 1)
             Dim Str As String = Strs(Cp)
-            ' The last colon splits the line, so the name after it may not contain a colon. Any
-            ' colon inside the name moves text into the length part.
-            Dim dl As Integer = Str.LastIndexOf(":")
+            ' The first colon splits the line: the length never holds one, the name may.
+            Dim dl As Integer = Str.IndexOf(":")
             If dl > 0 Then
                 Dim Tstr As String = Str.Substring(0, dl).Trim()
                 Dim Nstr As String = Str.Substring(dl + 1).Trim()
@@ -234,7 +233,7 @@ Public Class Form1
 
         Dim s As String
         ' The command is built from the old name before P is switched to the output name below.
-        s = String.Format("cmd /U /K """"{0}"" -add ""{1}"" -ipod ""{2}""", bfn, P.FFlNm, P.FFlNm & ".ipod.m4a")
+        s = String.Format("cmd /U /K """"{0}"" -add ""{1}"" -ipod ""{2}""""", bfn, P.FFlNm, P.FFlNm & ".ipod.m4a")
         ' Shell returns at once, so P points to the .ipod.m4a file before MP4Box has finished
         ' writing it.
         P.FFlNm = P.FFlNm & ".ipod.m4a" : P.File = P.File & ".ipod.m4a"

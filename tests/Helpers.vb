@@ -51,6 +51,12 @@ Module Helpers
         Next
     End Function
 
+    ''' <summary>Drops files and folders on ScanFile's list, as a drag from the file manager does.</summary>
+    Public Sub Drop(ByVal s As ScanFile, ByVal ParamArray files As String())
+        Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.LstVw, {e})
+    End Sub
+
     ''' <summary>Chooses the book through Button5 and, when given, the cover through Button12.</summary>
     Public Sub ChooseBook(ByVal f As Form1, ByVal book As String, Optional ByVal cover As String = Nothing)
         Answer(book) : f.Button5.PerformClick()

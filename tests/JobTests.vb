@@ -56,9 +56,7 @@ Public Class JobTests
         Dim f As Form1 = Main()
         Dim s As ScanFile = SSA_Gen.My.MyProject.Forms.ScanFile
         s.Show()
-        Dim drop As New DataObject(DataFormats.FileDrop, {Data("01.mp3"), Data("02.mp3")})
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(s.LstVw, {New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+        Drop(s, Data("01.mp3"), Data("02.mp3"))
         Assert.Equal(2, s.LstVw.Rows.Count)
         Assert.Equal("Глава 2", s.LstVw.Rows(1).Cells(3).Value)
         Assert.Matches("^00:00:0[67]\.\d{3}$", CStr(s.LstVw.Rows(1).Cells(4).Value))

@@ -564,8 +564,8 @@ Public Class Form1
                     tst = Str.Substring(0, 12) : vl = TimeStr_To_Sec(tst)
                     Str = Str.Remove(0, 12).Trim()
                     ' After the time, the next two characters are skipped. An empty name becomes
-                    ' the running number "001", "002" and so on.
-                    snm = Str.Remove(0, 2).Trim()
+                    ' the running number "001", "002" and so on; Mid gives "" when nothing follows.
+                    snm = Mid(Str, 3).Trim()
                     If snm <> "" Then
                         ' The name's bytes in the system ANSI code page are read again as UTF-8.
                         snm = System.Text.Encoding.UTF8.GetString(System.Text.Encoding.Default.GetBytes(snm))

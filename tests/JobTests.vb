@@ -77,6 +77,11 @@ Public Class JobTests
         Assert.Equal({"Chapter one", "Глава: два", "Chapter three"}, P.Lst.Skip(1).Select(Function(t) t.Inf))
         Assert.Equal({10.0F, 15.0F, 15.0F}, P.Lst.Skip(1).Select(Function(t) t.Len))
 
+        ' A blank chapter title takes its running number.
+        ChooseBook(f, Data("blank.m4b"))
+        f.Button14.PerformClick()
+        Assert.Equal({"Chapter one", "002", "Chapter three"}, P.Lst.Skip(1).Select(Function(t) t.Inf))
+
         ChooseBook(f, Data("01.mp3"))
         f.Button14.PerformClick()
         Assert.StartsWith("Раздел Menu не найден", LastLog(f))

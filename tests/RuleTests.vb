@@ -63,19 +63,19 @@ Public Class RuleTests
         s.Show()
         Drop(s, Path.GetDirectoryName(Data("01.mp3")))
         Drop(s, Data("01.mp3"))
-        Assert.Equal(4, s.LstVw.Rows.Count)
-        Assert.Equal("004", s.LstVw.Rows(3).Cells(0).Value)
+        Assert.Equal(5, s.LstVw.Rows.Count)
+        Assert.Equal("005", s.LstVw.Rows(4).Cells(0).Value)
 
         s.Button7.PerformClick()
         Assert.Equal(0, s.LstVw.Rows.Count)
         Drop(s, Path.GetDirectoryName(Data("01.mp3")))
         s.LstVw.Sort(s.LstVw.Columns(2), ComponentModel.ListSortDirection.Descending)
         s.Button6.PerformClick()
-        Assert.Equal({"001", "002", "003"}, s.LstVw.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value))
+        Assert.Equal({"001", "002", "003", "004"}, s.LstVw.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value))
 
         s.ComboBox1.SelectedIndex = 1
         s.Button1.PerformClick()
-        Assert.Equal({"book", "02", "01"}, P.Lst.Skip(1).Select(Function(t) t.Inf))
+        Assert.Equal({"book", "blank", "02", "01"}, P.Lst.Skip(1).Select(Function(t) t.Inf))
     End Sub
 
     <Fact>

@@ -46,7 +46,7 @@ Public Class Dialog2
             Else
                 S &= P.Lst(i).Inf
             End If
-            TB_PV2.Text &= S & vbNewLine
+            TB_PV2.Text &= S.Trim & vbNewLine
         Next
         TB_PV2.Text = TB_PV2.Text.Trim
     End Sub

@@ -11,7 +11,8 @@ Public Class Form1
             LogAdd("Неправильный текст") : Exit Sub
         End If
 
-        Dim s As String = t
+        ' Lines may end in CR LF, LF alone or CR alone; all become CR before the split.
+        Dim s As String = t.Replace(vbCrLf, vbCr).Replace(vbLf, vbCr)
         Dim Strs As String() = s.Split(CChar(vbCr))
 
         If Strs Is Nothing OrElse Strs.Length < 1 Then
@@ -333,8 +334,8 @@ Public Class Form1
         Try
             fn = My.Application.Info.DirectoryPath & "\SSA_Gen_Info.htm"
             ' DirectoryPath may already end in a backslash, for example at a drive root. This
-            ' removes the doubled one.
-            fn = fn.Replace("\\", "\")
+            ' removes the doubled one but keeps the leading pair of a network path (\\server\share).
+            fn = fn.Substring(0, 1) & fn.Substring(1).Replace("\\", "\")
             s = IO.File.ReadAllText(fn)
         Catch ex As Exception
             s = "<h3>Файл не найден</h3>"

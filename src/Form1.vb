@@ -261,7 +261,7 @@ Public Class Form1
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
         Dim s As String = "PERFORMER """ & P.Artist & """"
         s = s & vbNewLine & "TITLE """ & P.Name & """"
-        s = s & vbNewLine & "FILE """ & P.File & """ WAVE" & ""
+        s = s & vbNewLine & "FILE """ & P.File & """ WAVE"
         Dim Cnt As Integer = 0
         Dim Sm As Single = 0
         For Cp As Integer = 1 To P.K

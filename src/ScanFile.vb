@@ -15,7 +15,7 @@ Public Class ScanFile
     End Sub
 
     Private Sub OUT_INF()
-        Dim C As Integer = LstVw.Rows.Count, sn As String, tl As String, ln As String, rs As String, L As Single
+        Dim C As Integer = LstVw.Rows.Count, sn As String, tl As String, rs As String, L As Single
         Dim V As Byte
         If C < 1 Then Exit Sub
 
@@ -33,7 +33,7 @@ Public Class ScanFile
                 ' Cell 5 holds milliseconds, so 3723500 becomes 3723.5 and the line reads
                 ' "3723.5:title".
                 L = LstVw.Rows(I).Cells(5).Value / 1000
-                rs = rs & L & ":" & tl & Chr(13) & Chr(10)
+                rs = rs & L & ":" & tl & vbCrLf
             End If
         Next
 
